@@ -25,7 +25,7 @@ Public Class Form1
         ' A missing value keeps the current position.
         Left = My.Computer.Registry.GetValue(K, "WindowLeft", Left)
         Top = My.Computer.Registry.GetValue(K, "WindowTop", Top)
-        OffsetTX = CStr(My.Computer.Registry.GetValue(K, "Transponder", ""))
+        OffsetTX = My.Computer.Registry.GetValue(K, "Transponder", OffsetTX)
     End Sub
     Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         SaveSettings()
