@@ -84,7 +84,7 @@ Public Class Form1
         Else
             FA = "100000000"
         End If
-        NumericUpDown1.Value = FAc
+        NumericUpDown1.Value = FA
 
     End Sub
 
