@@ -9,7 +9,7 @@ Public Class RadioTests
             Bench.WaitFor(Function() Bench.Received("COM14").Length >= 2)
             form.NoneToolStripMenuItem.PerformClick()
             Dim sent As Integer = Bench.Received("COM14").Length
-            Assert.Equal({"FA;", "FA;"}, Bench.Received("COM12").Take(2))
+            Assert.Equal({"FA;", "FA;"}, Bench.Received("COM12"))
             Assert.Equal({"FA00145912000;", "FA00145912000;"}, Bench.Received("COM14"))
             Assert.Equal(145912000D, form.NumericUpDown1.Value)
             Assert.Equal("Doppler: 7000", form.Text)

@@ -28,27 +28,18 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Public Sub SatOkSetsTheTransponder()
+    Public Sub SatCancelLeavesTheTransponderAndOkSetsIt()
         Using bench As New Bench()
-            bench.Start().SATToolStripMenuItem.PerformClick()
-            Dim dialog As Dialog1 = Application.OpenForms.OfType(Of Dialog1)().Single()
-            Assert.Equal(581605000D, dialog.NumericUpDown1.Value)
-            dialog.NumericUpDown1.Value = 435000000
-            dialog.OK_Button.PerformClick()
+            Dim form As Form1 = bench.Start()
+            For Each button As String In {"Cancel", "OK"}
+                form.SATToolStripMenuItem.PerformClick()
+                Dim dialog As Dialog1 = Application.OpenForms.OfType(Of Dialog1)().Single()
+                Assert.Equal(581605000D, dialog.NumericUpDown1.Value)
+                dialog.NumericUpDown1.Value = 435000000
+                If button = "OK" Then dialog.OK_Button.PerformClick() Else dialog.Cancel_Button.PerformClick()
+                Assert.True(dialog.IsDisposed)
+            Next
             Assert.Equal(435000000, OffsetTX)
-            Assert.True(dialog.IsDisposed)
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub SatCancelLeavesTheTransponder()
-        Using bench As New Bench()
-            bench.Start().SATToolStripMenuItem.PerformClick()
-            Dim dialog As Dialog1 = Application.OpenForms.OfType(Of Dialog1)().Single()
-            dialog.NumericUpDown1.Value = 435000000
-            dialog.Cancel_Button.PerformClick()
-            Assert.Equal(581605000, OffsetTX)
-            Assert.True(dialog.IsDisposed)
         End Using
     End Sub
 

@@ -1,8 +1,8 @@
 ' Stand-in for a radio on a serial CAT line: one runs behind each port, its standard input and
 ' output joined to the port by socat. It holds a frequency, a mode and a transmit state; after
 ' each command it answers with the state that the command set or asked for, as a radio with
-' auto information on does ("?;" for a command it doesn't know), and writes the command as a
-' line to its log. An answer delay in milliseconds makes it a radio that answers late.
+' auto information on does ("?;" for a command it doesn't know). Each command goes as a line to
+' its log before the answer. An answer delay in milliseconds makes it a radio that answers late.
 ' Usage: Radio.exe FREQUENCY LOGFILE [DELAY]
 Module Radio
 
@@ -24,6 +24,7 @@ Module Radio
             End If
             Dim received As String = command.ToString()
             command.Clear()
+            IO.File.AppendAllText(logFile, received & ";" & vbLf)
             Dim answer As String
             Select Case Left(received, 2)
                 Case "FA"
@@ -42,7 +43,6 @@ Module Radio
             Dim bytes As Byte() = Text.Encoding.ASCII.GetBytes(answer)
             output.Write(bytes, 0, bytes.Length)
             output.Flush()
-            IO.File.AppendAllText(logFile, received & ";" & vbLf)
         Loop
     End Sub
 
