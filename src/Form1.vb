@@ -42,10 +42,10 @@ Public Class Form1
 
     Private Sub Zjisti_FA()
 
-        ' SerialPort2 serves both radios, so every user must close it before returning; PortName
-        ' cannot be changed while the port is open.
-        SerialPort2.PortName = PortRX
+        ' SerialPort2 serves both radios, so every user closes it first, as a failed call may have
+        ' left it open, and again before returning; PortName cannot be changed while it is open.
         SerialPort2.Close()
+        SerialPort2.PortName = PortRX
         SerialPort2.Open()
 
         Dim dataOut As Byte() = System.Text.Encoding.ASCII.GetBytes("FA;")
@@ -59,10 +59,10 @@ Public Class Form1
         SerialPort2.Close()
     End Sub
     Private Sub Vypocti_F_TX()
-        ' An empty reply falls back to FAinit, so the last sync does not leave FA blank.
-        If FA.Length = 0 Then FA = FAinit
-        ' The reply must hold at least 13 characters; this takes the nine digits after "FA00", so
-        ' "FA00435670000;" gives 435670000.
+        ' An empty reply, or one cut short before the 13 characters read below, falls back to
+        ' FAinit, so the last sync does not leave FA blank.
+        If FA.Length < 13 Then FA = FAinit
+        ' This takes the nine digits after "FA00", so "FA00435670000;" gives 435670000.
         FA = FA.Substring(4, 9)
         FAc = CInt(FA)
         ' The result is always the distance between the reading and OffsetTX, whichever of the two
@@ -94,8 +94,8 @@ Public Class Form1
     ''' FA_TXprijate.
     ''' </summary>
     Sub Posli_do_TX()
-        SerialPort2.PortName = PortTX
         SerialPort2.Close()
+        SerialPort2.PortName = PortTX
         SerialPort2.Open()
 
         Dim dataOut As Byte() = System.Text.Encoding.ASCII.GetBytes(FA_TX)

@@ -13,13 +13,14 @@ Public NotInheritable Class Bench
 
     ''' <param name="transponder">Saved as Transponder; Nothing leaves nothing saved.</param>
     ''' <param name="rxDelay">How many milliseconds the receive radio takes to answer.</param>
-    Public Sub New(Optional ByVal transponder As Object = 581605000, Optional ByVal rxFrequency As Integer = 435670000, Optional ByVal rxDelay As Integer = 0)
+    ''' <param name="rxPart">How many characters of its answer the receive radio sends before the delay.</param>
+    Public Sub New(Optional ByVal transponder As Object = 581605000, Optional ByVal rxFrequency As Integer = 435670000, Optional ByVal rxDelay As Integer = 0, Optional ByVal rxPart As Integer = 0)
         Dim folder As String = Path.Combine(Path.GetTempPath(), "sdrcc-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
         Directory.SetCurrentDirectory(folder)
         Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("Software\IcomPC", False)
         If transponder IsNot Nothing Then Microsoft.Win32.Registry.SetValue(Key, "Transponder", transponder)
-        Lines.Add(Plug("COM12", rxFrequency & " COM12.log " & rxDelay))
+        Lines.Add(Plug("COM12", rxFrequency & " COM12.log " & rxDelay & " " & rxPart))
         Lines.Add(Plug("COM14", "145000000 COM14.log"))
         WaitFor(Function() File.Exists("COM12") AndAlso File.Exists("COM14"))
     End Sub

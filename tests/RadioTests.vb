@@ -98,10 +98,16 @@ Public Class RadioTests
     End Sub
 
     <Fact>
-    Public Sub LateReceiveRadioFallsBackToFAinit()
+    Public Sub LateOrCutShortReceiveReplyFallsBackToFAinit()
         Using bench As New Bench(rxFrequency:=436000000, rxDelay:=300)
             bench.Start().Button12.PerformClick()
             Assert.Equal({"FA00145941900;"}, Bench.Received("COM14"))
+        End Using
+        Using bench As New Bench(rxFrequency:=436000000, rxDelay:=300, rxPart:=5)
+            bench.Start().Button12.PerformClick()
+            Assert.Equal({"FA00145941900;"}, Bench.Received("COM14"))
+            ' The rest of the answer comes after the sync; the radio's line stays until it is sent.
+            Threading.Thread.Sleep(300)
         End Using
     End Sub
 

@@ -2,14 +2,16 @@
 ' output joined to the port by socat. It holds a frequency, a mode and a transmit state; after
 ' each command it answers with the state that the command set or asked for, as a radio with
 ' auto information on does ("?;" for a command it doesn't know). Each command goes as a line to
-' its log before the answer. An answer delay in milliseconds makes it a radio that answers late.
-' Usage: Radio.exe FREQUENCY LOGFILE [DELAY]
+' its log before the answer. An answer delay in milliseconds makes it a radio that answers late;
+' with PART, the answer's first PART characters go at once and the rest after the delay.
+' Usage: Radio.exe FREQUENCY LOGFILE [DELAY [PART]]
 Module Radio
 
     Sub Main(ByVal args As String())
         Dim frequency As Long = CLng(args(0))
         Dim logFile As String = args(1)
         Dim delay As Integer = If(args.Length > 2, CInt(args(2)), 0)
+        Dim part As Integer = If(args.Length > 3, CInt(args(3)), 0)
         Dim mode As String = "2"
         Dim transmitting As Boolean = False
         Dim input As IO.Stream = Console.OpenStandardInput()
@@ -39,9 +41,12 @@ Module Radio
                 Case Else
                     answer = "?;"
             End Select
-            Threading.Thread.Sleep(delay)
             Dim bytes As Byte() = Text.Encoding.ASCII.GetBytes(answer)
-            output.Write(bytes, 0, bytes.Length)
+            Dim first As Integer = Math.Min(part, bytes.Length)
+            output.Write(bytes, 0, first)
+            output.Flush()
+            Threading.Thread.Sleep(delay)
+            output.Write(bytes, first, bytes.Length - first)
             output.Flush()
         Loop
     End Sub
